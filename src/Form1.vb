@@ -91,6 +91,9 @@ Public Class Form1
     Public Sub InitImage(ByVal img As Bitmap)
         bmpBackground = img
         Me.ScaleBar.Value = 100
+        ' The sliders take the picture's size first, or its middle may lie past their range.
+        Me.BarX.Maximum = bmpBackground.Width
+        Me.BarY.Maximum = bmpBackground.Height
         Me.BarX.Value = bmpBackground.Width / 2
         Me.BarY.Value = bmpBackground.Height / 2
         ResetImageSize()
@@ -461,7 +464,7 @@ Public Class Form1
         Dim output As Byte()
         Dim ms As New MemoryStream(original)
 
-        Dim originalImage As Bitmap = Image.FromStream(ms)
+        Dim originalImage As Bitmap = Drawing.Image.FromStream(ms)
         If width = -1 Then
             width = Fix(Convert.ToDouble(height) / Convert.ToDouble(originalImage.Height) * Convert.ToDouble(originalImage.Width))
         End If
@@ -484,8 +487,9 @@ Public Class Form1
         End If
 
         Dim thumbNail As New Bitmap(originalImage, width, height)
-        ' Assigned back because the Palette getter returns a copy.
-        thumbNail.Palette = GetTransparentColorPalette(originalImage)
+        ' Assigned back because the Palette getter returns a copy. Only a palette with entries is
+        ' assigned: Mono's GDI+ refuses an empty one, which every 32-bit original gives.
+        If originalImage.Palette.Entries.Length > 0 Then thumbNail.Palette = GetTransparentColorPalette(originalImage)
 
         ms = New MemoryStream
         ' GIF and PNG input are both written as PNG. Other types become JPEG, at quality 40 for
@@ -623,6 +627,9 @@ Public Class Form1
         Else
             Me.Rad2.Checked = True
         End If
+        ' Shows the restored colours and font in the swatches, the preview and the picture.
+        SetPreShowColor()
+        ReSingText()
     End Sub
     ''' <summary>
     ''' Any exception from the call counts as offline. testconn decides whether the banner panels

@@ -33,7 +33,7 @@ Public Class frmOtherProduct
 
     Sub StartLink(ByVal index As Integer)
         ' When testconn is False the click is ignored and no message is shown.
-        If testconn = False Then
+        If AppHelper.testconn = False Then
         Else
             ' An index outside 1 to 9 matches no case and opens nothing.
             Select Case index

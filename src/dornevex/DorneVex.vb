@@ -18,10 +18,16 @@ Namespace dornevex
     Public Class DorneVex
         Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
         
+        ' The .config's address for the service. It is read before the first client is made: under
+        ' Mono, making one hands the configuration over to System.Web, which no longer sees it.
+        Private Shared ReadOnly urlSetting As String = System.Configuration.ConfigurationManager.AppSettings("ImageMerge.dornevex.DorneVex")
+
         Public Sub New()
             MyBase.New
-            ' Default endpoint; assign Url before a call to reach another server.
+            ' Default endpoint, unless the .config's appSettings key ImageMerge.dornevex.DorneVex
+            ' names another; assign Url before a call to reach another server.
             Me.Url = "http://service.example/LK/DorneVex.asmx"
+            If Not urlSetting Is Nothing Then Me.Url = urlSetting
         End Sub
         
         <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/DorneVexHost/DorneVex/GetServerDate", RequestNamespace:="http://tempuri.org/DorneVexHost/DorneVex", ResponseNamespace:="http://tempuri.org/DorneVexHost/DorneVex", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
