@@ -3,7 +3,6 @@
 ' call GetServerDate with this machine's date and time. Every other call, RegisterFirst,
 ' RegisterAgain and CheckMachine among them, gets a SOAP fault: it never registers anything.
 ' Start it as: mono DorneVexHost.exe PORT
-Imports System.IO
 Imports System.Net
 Imports System.Text
 Imports System.Threading
