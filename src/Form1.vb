@@ -210,6 +210,7 @@ Public Class Form1
                 objGraphics.DrawString(StrText, FontDialog1.Font, Brushy, x, y)
             Case 1
                 Dim W As Integer = IIf(strSize.Width > strSize.Height, strSize.Width, strSize.Height)
+                If W = 0 Then Exit Select ' An empty caption has no size, so there is nothing to draw.
                 ' The gradient line runs 1.5 × the text's larger side out from the text point on
                 ' each side. For example, a 40 px side with Dial2 at 0 gives a line from +60 to
                 ' -60 on x.

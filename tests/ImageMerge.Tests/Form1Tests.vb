@@ -76,6 +76,17 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub EmptyingTheGradientCaptionLeavesThePictureUncaptioned()
+        Using f As Form1 = StartForm(New Form1(Picture(300, 200)))
+            Assert.True(f.Rad2.Checked)
+            f.TextBox1.Text = ""
+            Assert.Equal(Rectangle.Empty, CaptionBounds(f.PictureBox1.Image))
+            f.TextBox1.Text = "New"
+            Assert.NotEqual(Rectangle.Empty, CaptionBounds(f.PictureBox1.Image))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TheChosenFontSizesTheCaption()
         Using f As Form1 = StartForm(New Form1(Picture(300, 200)))
             Dim before As Integer = CaptionBounds(f.Image).Height
