@@ -78,6 +78,7 @@ Public Class Form1
         Dim z As New Bitmap(Rew, Reh)
         Dim zg As Graphics = Graphics.FromImage(z)
         zg.DrawImage(loadBmp, 0, 0, Rew, Reh) '縮放圖片
+        zg.Dispose()
         bmpBackground = z
         ' The sliders range over the scaled image, so positions are in scaled pixels.
         Me.BarX.Maximum = bmpBackground.Width
@@ -120,7 +121,7 @@ Public Class Form1
             Dim fn As String = OpenFileDialog1.FileName
             ' With no dot in the name, the previous extension is kept.
             If fn.LastIndexOf(".") > -1 Then _ImageSubFilename = fn.Substring(fn.LastIndexOf(".") + 1)
-            loadBmp = New Bitmap(fn) '選擇圖片
+            loadBmp = New Bitmap(New MemoryStream(File.ReadAllBytes(fn))) '選擇圖片 (read into memory, so the file is not held open)
             InitImage(loadBmp)
             ' Hides the help overlay once an image is loaded.
             Me.Box2Visible.Checked = False
@@ -151,7 +152,8 @@ Public Class Form1
         Dim ga As Graphics = Graphics.FromImage(bmp)
         ' Painting white first means transparent pixels in the background come out white, not
         ' clear.
-        ga.FillRectangle(New SolidBrush(Color.White), 0, 0, Width, Height)  '清空底稿(背景為白色)
+        ga.FillRectangle(Brushes.White, 0, 0, Width, Height)  '清空底稿(背景為白色)
+        ga.Dispose()
         ga = Graphics.FromImage(bmp)
         ga.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
         ga.FillRectangle(FTB, 0, 0, Width, Height) '畫背景(圖片)
@@ -182,6 +184,8 @@ Public Class Form1
         CallMode(ga, SelectIndex, Stext, SizeS)
 
         ga.EndContainer(state)
+        ga.Dispose()
+        FTB.Dispose()
         PictureBox1.Image = bmp
         ReSetBar()
         Return (bmp)
@@ -208,15 +212,17 @@ Public Class Form1
             Case 0
                 Dim Brushy As New SolidBrush(Color.FromArgb(Me.alpha.Value, color0))
                 objGraphics.DrawString(StrText, FontDialog1.Font, Brushy, x, y)
+                Brushy.Dispose()
             Case 1
                 Dim W As Integer = IIf(strSize.Width > strSize.Height, strSize.Width, strSize.Height)
                 If W = 0 Then Exit Select ' An empty caption has no size, so there is nothing to draw.
-                ' The gradient line runs 1.5 × the text's larger side out from the text point on
+                ' The gradient line runs 1.5 × the text's larger side out from the text's middle on
                 ' each side. For example, a 40 px side with Dial2 at 0 gives a line from +60 to
                 ' -60 on x.
-                Dim xyp As XYPoint = GetPoints(W * 1.5, Me.BarX.Value, Me.BarY.Maximum - Me.BarY.Value)
+                Dim xyp As XYPoint = GetPoints(W * 1.5, strSize.Width / 2, strSize.Height / 2)
                 Dim BP As Object = New System.Drawing.Drawing2D.LinearGradientBrush(xyp.StartPoint, xyp.EndPoint, Color.FromArgb(Me.alpha2.Value, color1), Color.FromArgb(Me.alpha2.Value, color2))
                 objGraphics.DrawString(StrText, FontDialog1.Font, BP, x, y)
+                BP.Dispose()
         End Select
     End Function
     Private Sub MyXPButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -255,6 +261,7 @@ Public Class Form1
         ReSingText()
     End Sub
     Public Sub SaveFile()
+        If bmpBackground Is Nothing Then Return ' Nothing is loaded, so there is nothing to save.
         If Me.SaveFileDialog1.ShowDialog = DialogResult.OK Then
             Dim bmp As Bitmap = ReSingText()
             Dim filename As String = Me.SaveFileDialog1.FileName
@@ -382,6 +389,8 @@ Public Class Form1
 
         gg.FillRectangle(BPC, 0, 0, showColor.Width, showColor.Height)
         gg.DrawImage(bmp, New Point(0, 0))
+        gg.Dispose()
+        BPC.Dispose()
         Me.showColor.Image = bmp
     End Sub
 
@@ -432,11 +441,11 @@ Public Class Form1
     ''' <summary>
     ''' Turns a typed width into a whole percent of the original, clamped to ScaleBar's 1..200. The
     ''' aspect ratio is always kept: an 800 px original typed as 400 becomes 50%. Nothing happens
-    ''' when the text is empty or matches the current width.
+    ''' when the text is empty, is no number or matches the current width.
     ''' </summary>
     Private Sub infoX_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles infoX.LostFocus
         If loadBmp Is Nothing Then Return
-        If Me.infoX.Text.Length > 0 And (Rew.ToString <> Me.infoX.Text) Then
+        If Me.infoX.Text.Length > 0 And (Rew.ToString <> Me.infoX.Text) And IsNumeric(Me.infoX.Text) Then
             Dim pc As Single = CSng(CInt(Me.infoX.Text) / loadBmp.Width * 100)
             If pc > Me.ScaleBar.Maximum Then pc = Me.ScaleBar.Maximum
             If pc < Me.ScaleBar.Minimum Then pc = Me.ScaleBar.Minimum
@@ -451,7 +460,7 @@ Public Class Form1
     ''' </summary>
     Private Sub infoY_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles infoY.LostFocus
         If loadBmp Is Nothing Then Return
-        If Me.infoY.Text.Length > 0 And (Reh.ToString <> Me.infoY.Text) Then
+        If Me.infoY.Text.Length > 0 And (Reh.ToString <> Me.infoY.Text) And IsNumeric(Me.infoY.Text) Then
             Dim pc As Single = CSng(CInt(Me.infoY.Text) / loadBmp.Height * 100)
             If pc > Me.ScaleBar.Maximum Then pc = Me.ScaleBar.Maximum
             If pc < Me.ScaleBar.Minimum Then pc = Me.ScaleBar.Minimum
@@ -509,7 +518,7 @@ Public Class Form1
         End If
         thumbNail.Dispose()
         originalImage.Dispose()
-        Return ms.GetBuffer
+        Return ms.ToArray
     End Function
 
     Private Sub SaveJpgWithCompression(ByVal original As Image, ByVal fileName As String, ByVal compression As Long)

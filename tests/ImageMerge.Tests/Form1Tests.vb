@@ -203,6 +203,12 @@ Public Class Form1Tests
             Raise(f.infoY, "OnLostFocus", EventArgs.Empty)
             Assert.Equal("75", f.infoX.Text)
             Assert.Equal(New Size(75, 50), CType(f.Image, Bitmap).Size)
+            ' A shifted digit key types a symbol, which leaves the size as it is.
+            For Each box As TextBox In New TextBox() {f.infoX, f.infoY}
+                box.Text = "!"
+                Raise(box, "OnLostFocus", EventArgs.Empty)
+            Next
+            Assert.Equal(New Size(75, 50), CType(f.Image, Bitmap).Size)
         End Using
     End Sub
 
@@ -222,6 +228,14 @@ Public Class Form1Tests
     Public Sub SaveWritesTheMergedPictureInTheFormatOfItsExtension()
         Dim file As String = Path.Combine(Path.GetTempPath, "imagemerge-save.jpg")
         System.IO.File.Delete(file)
+        ' With no picture loaded there is nothing to save, and no dialog opens.
+        Using f As Form1 = StartForm()
+            f.SaveFileDialog1.FileName = file
+            Dim answer As Timer = AnswerDialog("Save")
+            f.MenuItem7.PerformClick()
+            answer.Stop()
+            Assert.False(System.IO.File.Exists(file))
+        End Using
         Using f As Form1 = StartForm(New Form1(Picture(300, 200)))
             f.SaveFileDialog1.FileName = file
             AnswerDialog("Save")

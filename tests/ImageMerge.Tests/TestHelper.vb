@@ -23,9 +23,9 @@ Module TestHelper
 
     ''' <summary>
     ''' Once the next modal window opens, hands it to seen, then clicks its visible button with
-    ''' that caption, as a user would.
+    ''' that caption, as a user would. Stop the timer it returns when no window is to open.
     ''' </summary>
-    Public Sub AnswerDialog(ByVal caption As String, Optional ByVal seen As Action(Of Form) = Nothing)
+    Public Function AnswerDialog(ByVal caption As String, Optional ByVal seen As Action(Of Form) = Nothing) As Timer
         Dim ticks As Integer = 0
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
@@ -42,7 +42,8 @@ Module TestHelper
                                Next
                            End Sub
         t.Start()
-    End Sub
+        Return t
+    End Function
 
     Private Function FindButton(ByVal parent As Control, ByVal caption As String) As Button
         For Each c As Control In parent.Controls
