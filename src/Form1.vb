@@ -220,7 +220,7 @@ Public Class Form1
                 ' each side. For example, a 40 px side with Dial2 at 0 gives a line from +60 to
                 ' -60 on x.
                 Dim xyp As XYPoint = GetPoints(W * 1.5, strSize.Width / 2, strSize.Height / 2)
-                Dim BP As Object = New System.Drawing.Drawing2D.LinearGradientBrush(xyp.StartPoint, xyp.EndPoint, Color.FromArgb(Me.alpha2.Value, color1), Color.FromArgb(Me.alpha2.Value, color2))
+                Dim BP As New System.Drawing.Drawing2D.LinearGradientBrush(xyp.StartPoint, xyp.EndPoint, Color.FromArgb(Me.alpha2.Value, color1), Color.FromArgb(Me.alpha2.Value, color2))
                 objGraphics.DrawString(StrText, FontDialog1.Font, BP, x, y)
                 BP.Dispose()
         End Select
