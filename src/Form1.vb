@@ -476,17 +476,17 @@ Public Class Form1
 
         Dim originalImage As Bitmap = Drawing.Image.FromStream(ms)
         If width = -1 Then
-            width = Fix(Convert.ToDouble(height) / Convert.ToDouble(originalImage.Height) * Convert.ToDouble(originalImage.Width))
+            width = Fix(height / originalImage.Height * originalImage.Width)
         End If
         If height = -1 Then
-            height = Fix(Convert.ToDouble(width) / Convert.ToDouble(originalImage.Width) * Convert.ToDouble(originalImage.Height))
+            height = Fix(width / originalImage.Width * originalImage.Height)
         End If
         If originalImage.Width <= width And originalImage.Height <= height And False Then
             Return original
         End If
 
-        Dim ratioX As Double = Convert.ToDouble(width) / Convert.ToDouble(originalImage.Width)
-        Dim ratioY As Double = Convert.ToDouble(height) / Convert.ToDouble(originalImage.Height)
+        Dim ratioX As Double = width / originalImage.Width
+        Dim ratioY As Double = height / originalImage.Height
 
         ' Fits inside the box using the smaller ratio. For 1000×500 into 300×300 the ratios are
         ' 0.3 and 0.6, so the height becomes 150.
