@@ -3,7 +3,6 @@ Public Class AssemblyHelper
     ''' Returns the assembly that defines AssemblyHelper, not the caller's or the entry assembly.
     ''' </summary>
     Public Shared Function GetAssembly() As Reflection.Assembly
-        Dim aType As Type = GetType(AssemblyHelper)
-        Return aType.Assembly
+        Return GetType(AssemblyHelper).Assembly
     End Function
 End Class
