@@ -25,9 +25,9 @@ Public Class frmOtherProduct
     End Sub
 
     Private Sub PictureBox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click, PictureBox2.Click, PictureBox3.Click, PictureBox4.Click, PictureBox5.Click, PictureBox6.Click, PictureBox7.Click, PictureBox8.Click, PictureBox9.Click
-        Dim lbl As System.Windows.Forms.PictureBox = CType(sender, PictureBox)
+        Dim pic As System.Windows.Forms.PictureBox = CType(sender, PictureBox)
         ' Uses the same naming rule, so PictureBoxN opens the same site as LinkLabelN.
-        Dim index As String = lbl.Name(lbl.Name.Length - 1)
+        Dim index As String = pic.Name(pic.Name.Length - 1)
         StartLink(CInt(index))
     End Sub
 
